@@ -17,7 +17,7 @@ Public MustInherit Class AbsOperBase
         If insideAbs.hasVariableNoConst = False Then
             If insideAbs.numberOfTerms = 1 Then
                 Dim i As ExprStr
-                i = New ExprStr(insideAbs.getExpr(0).str)
+                i = insideAbs.getExpr(0)
                 sh.startPoly = beforeabs
                 sh.endPoly = afterabs
                 Dim link As String = "The_Real_Number_System.htm#Absolute_Value"
