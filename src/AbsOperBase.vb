@@ -16,14 +16,14 @@ Public MustInherit Class AbsOperBase
         sh = New StepHolder(Nothing)
         If insideAbs.hasVariableNoConst = False Then
             If insideAbs.numberOfTerms = 1 Then
-                Dim i As ExprStr
-                i = insideAbs.getExpr(0)
+                Dim term As ExprStr
+                term = insideAbs.getExpr(0)
                 sh.startPoly = beforeabs
                 sh.endPoly = afterabs
                 Dim link As String = "The_Real_Number_System.htm#Absolute_Value"
                 ' Result always carries an explicit plus sign.
-                s = "+" & i.absNoSign()
-                t = "The absolute value of #" & i.str & "# is #" & s & "#, so the absolute value symbols can be removed."
+                s = "+" & term.absNoSign()
+                t = "The absolute value of #" & term.str & "# is #" & s & "#, so the absolute value symbols can be removed."
                 ' Bare value only when nothing follows and the preceding operator is empty or
                 ' plus; otherwise parentheses keep the signed value grouped.
                 If (beforeabs = "" Or beforeabs = "+") And afterabs = "" Then
